@@ -396,7 +396,7 @@ Public Class Form1
                 End
 
             Case System.PlatformID.Win32NT
-                Dim vNum As Integer = Environment.Version.Major
+                Dim vNum As Integer = VersionInfo.Version.Major
                 Select Case vNum
 
                     Case 5
@@ -611,7 +611,7 @@ Public Class Form1
         Else
             ' The second argument appends, creating the file if it is missing. Each call adds
             ' another copy, and nothing checks whether the entry is already there. GetLocation is
-            ' only set from fr.cfg in Load.
+            ' set from fr.cfg in Load, and by Settings when it stores a new path.
             Dim fs As StreamWriter = New StreamWriter(GetLocation, True)
             fs.Write(genedhost.Text)
             fs.Close()

@@ -17,9 +17,6 @@ Public Class Settings
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         DialogResult = Windows.Forms.DialogResult.OK
-        ' This is assigned before the path is checked, so Form1 receives the typed text even when
-        ' it is rejected below.
-        Form1.GetLocation = HttpdConf.Text
 
         ' An empty box closes without touching fr.cfg only when a path is already stored. With no
         ' fr.cfg, an empty box drops to the error branch. fr.cfg is a relative path, so it
@@ -36,6 +33,9 @@ Public Class Settings
             Dim OpenWriter As New StreamWriter("fr.cfg")
             OpenWriter.Write(HttpdConf.Text)
             OpenWriter.Close()
+            ' Form1 receives the path only once it is stored, so a rejected path or an empty box
+            ' leaves its location as it was.
+            Form1.GetLocation = HttpdConf.Text
             ' This unlocks the main window that Settings_Load disabled when no fr.cfg existed.
             Form1.Enabled = True
 
