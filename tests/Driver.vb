@@ -1,0 +1,57 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>
+''' Runs one step of the program in a process of its own, for the tests of the steps that end the
+''' program (End stops the whole process) and of its start through My.Application. Run by the
+''' tests as "mono vHostGen.Tests.exe STEP" in the program's working folder.
+''' </summary>
+Module Driver
+
+    <STAThread>
+    Function Main(ByVal args As String()) As Integer
+        Select Case args(0)
+            Case "start"
+                ' Reports the main window once My.Application's message loop shows it, then closes it,
+                ' which ends the program only when it is the main form.
+                Dim look As New Windows.Forms.Timer With {.Interval = 100}
+                AddHandler look.Tick, Sub()
+                                          look.Stop()
+                                          With Program.Form1
+                                              Console.WriteLine("visible={0} enabled={1}", .Visible, .Enabled)
+                                              Console.WriteLine("DoNothing={0} AllOpts={1} AllowDeny={2}", .DoNothing.Checked, .AllOpts.Checked, .AllowDeny.Checked)
+                                              Console.WriteLine("RunCGI={0} SymLinks={1} DirBrowse={2}", .RunCGI.Enabled, .SymLinks.Enabled, .DirBrowse.Enabled)
+                                              .Close()
+                                          End With
+                                      End Sub
+                look.Start()
+                vHostGen.My.MyApplication.Main(New String() {})
+                Return 0
+            Case "exit"
+                UI.Run(Sub()
+                           Program.Form1.Show()
+                           Program.Form1.ExitToolStripMenuItem.PerformClick()
+                       End Sub)
+            Case "quit"
+                UI.Run(Sub()
+                           Program.Form1.Show()
+                           Program.Settings.Cancel_Button.PerformClick()
+                       End Sub, "Yes")
+        End Select
+        Console.Write("still running")
+        Return 1
+    End Function
+
+    ''' <summary>Runs a step in a new process in the given folder and returns what it printed.</summary>
+    Function Drive(ByVal stepName As String, ByVal folder As String, ByRef exitCode As Integer) As String
+        Dim start As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "vHostGen.Tests.exe") & """ " & stepName) With {
+            .WorkingDirectory = folder, .UseShellExecute = False, .RedirectStandardOutput = True}
+        Using child = Process.Start(start)
+            If Not child.WaitForExit(60000) Then child.Kill()
+            child.WaitForExit()
+            exitCode = child.ExitCode
+            Return child.StandardOutput.ReadToEnd()
+        End Using
+    End Function
+
+End Module

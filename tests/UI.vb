@@ -1,0 +1,136 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+' The tests share the working folder and the program's forms, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs each test on one thread with a message loop, since the program's default form instances
+''' (My.Forms) belong to the thread that made them, and answers the message boxes and dialogs
+''' that the program opens, as a user would.
+''' </summary>
+Friend Module UI
+    Private Host As Control
+    Private ReadOnly Replies As New Queue(Of String)
+    Private ReadOnly Answered As New HashSet(Of Form)
+
+    ''' <summary>The program's default form instances on this thread.</summary>
+    Friend ReadOnly Property Program As vHostGen.My.MyProject.MyForms
+        Get
+            Return vHostGen.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>The text of each message box shown during the test, in order.</summary>
+    Public ReadOnly Messages As New List(Of String)
+
+    ''' <summary>
+    ''' Runs body on the UI thread with fresh forms. Each reply answers the next message box (the
+    ''' button's text) or file or folder dialog (the path picked) that opens.
+    ''' </summary>
+    Public Sub Run(ByVal body As Action, ByVal ParamArray replyList As String())
+        SyncLock Replies
+            If Host Is Nothing Then Start()
+        End SyncLock
+        Dim failure As Exception = Nothing
+        Host.Invoke(Sub()
+                        Reset()
+                        Reply(replyList)
+                        Try
+                            body()
+                        Catch ex As Exception
+                            failure = ex
+                        End Try
+                    End Sub)
+        If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ''' <summary>Queues more replies from inside a test body.</summary>
+    Public Sub Reply(ByVal ParamArray replyList As String())
+        For Each answer In replyList
+            Replies.Enqueue(answer)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Makes a new empty folder holding httpd.conf, with fr.cfg naming it when configured, and
+    ''' makes it the working folder, where the program looks for fr.cfg.
+    ''' </summary>
+    Public Function NewFolder(ByVal configured As Boolean) As String
+        Dim folder = Path.Combine(Path.GetTempPath(), "vhostgen-tests", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        File.WriteAllText(Path.Combine(folder, "httpd.conf"), "")
+        If configured Then File.WriteAllText(Path.Combine(folder, "fr.cfg"), Path.Combine(folder, "httpd.conf"))
+        Environment.CurrentDirectory = folder
+        Return folder
+    End Function
+
+    ''' <summary>Lets the message loop run for the given time.</summary>
+    Public Sub Pump(ByVal milliseconds As Integer)
+        Dim stopAt = DateTime.Now.AddMilliseconds(milliseconds)
+        Do
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop While DateTime.Now < stopAt
+    End Sub
+
+    Private Sub Start()
+        Dim ready As New ManualResetEvent(False)
+        Dim loopThread As New Thread(Sub()
+                                         Host = New Control()
+                                         Host.CreateControl()
+                                         Dim handle = Host.Handle
+                                         Dim answer As New Windows.Forms.Timer With {.Interval = 50}
+                                         AddHandler answer.Tick, AddressOf AnswerOpenDialogs
+                                         answer.Start()
+                                         ready.Set()
+                                         Application.Run()
+                                     End Sub)
+        loopThread.SetApartmentState(ApartmentState.STA)
+        loopThread.IsBackground = True
+        loopThread.Start()
+        ready.WaitOne()
+    End Sub
+
+    Private Sub Reset()
+        Program.Form1 = Nothing
+        Program.Settings = Nothing
+        Program.MoreOptions = Nothing
+        Program.Binderror = Nothing
+        Program.About = Nothing
+        Program.Frm = Nothing
+        Replies.Clear()
+        Messages.Clear()
+    End Sub
+
+    Private Sub AnswerOpenDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each box In Application.OpenForms.Cast(Of Form)().ToList()
+            Dim kind = box.GetType().Name
+            If (kind <> "MessageBoxForm" AndAlso kind <> "DialogForm") OrElse Not box.Visible OrElse Not Answered.Add(box) Then Continue For
+            Dim answer = If(Replies.Count > 0, Replies.Dequeue(), Nothing)
+            Select Case kind
+                Case "MessageBoxForm"
+                    Messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                    Dim buttons = Controls(box).OfType(Of Button)().ToList()
+                    Dim chosen = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer)
+                    If chosen Is Nothing Then chosen = buttons.First()
+                    chosen.PerformClick()
+                Case "DialogForm"
+                    Dim dialog = box.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)
+                    If TypeOf dialog Is FolderBrowserDialog Then
+                        CType(dialog, FolderBrowserDialog).SelectedPath = answer
+                        Controls(box).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+                    Else
+                        Controls(box).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = answer
+                        Controls(box).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Save" OrElse b.Text.Replace("&", "") = "Open").PerformClick()
+                    End If
+            End Select
+        Next
+    End Sub
+
+    Private Function Controls(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controls(c)))
+    End Function
+End Module
