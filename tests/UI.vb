@@ -14,7 +14,8 @@ Imports System.Threading
 Friend Module UI
     Private Host As Control
     Private ReadOnly Replies As New Queue(Of String)
-    Private ReadOnly Answered As New HashSet(Of Form)
+    Private ReadOnly Seen As New Dictionary(Of Form, Tuple(Of String, Integer))
+    Private Cleaned As Boolean
 
     ''' <summary>The program's default form instances on this thread.</summary>
     Friend ReadOnly Property Program As vHostGen.My.MyProject.MyForms
@@ -56,10 +57,14 @@ Friend Module UI
 
     ''' <summary>
     ''' Makes a new empty folder holding httpd.conf, with fr.cfg naming it when configured, and
-    ''' makes it the working folder, where the program looks for fr.cfg.
+    ''' makes it the working folder, where the program looks for fr.cfg. The first call removes
+    ''' the folders of earlier runs.
     ''' </summary>
     Public Function NewFolder(ByVal configured As Boolean) As String
-        Dim folder = Path.Combine(Path.GetTempPath(), "vhostgen-tests", Guid.NewGuid().ToString("N"))
+        Dim root = Path.Combine(Path.GetTempPath(), "vhostgen-tests")
+        If Not Cleaned AndAlso Directory.Exists(root) Then Directory.Delete(root, True)
+        Cleaned = True
+        Dim folder = Path.Combine(root, Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         File.WriteAllText(Path.Combine(folder, "httpd.conf"), "")
         If configured Then File.WriteAllText(Path.Combine(folder, "fr.cfg"), Path.Combine(folder, "httpd.conf"))
@@ -80,8 +85,7 @@ Friend Module UI
         Dim ready As New ManualResetEvent(False)
         Dim loopThread As New Thread(Sub()
                                          Host = New Control()
-                                         Host.CreateControl()
-                                         Dim handle = Host.Handle
+                                         Dim handle = Host.Handle ' Invoke needs the window made.
                                          Dim answer As New Windows.Forms.Timer With {.Interval = 50}
                                          AddHandler answer.Tick, AddressOf AnswerOpenDialogs
                                          answer.Start()
@@ -92,6 +96,14 @@ Friend Module UI
         loopThread.IsBackground = True
         loopThread.Start()
         ready.WaitOne()
+        ' Ends the loop before the runner unloads the tests, which would otherwise abort it.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                             Host.Invoke(Sub()
+                                                                             Reset()
+                                                                             Application.ExitThread()
+                                                                         End Sub)
+                                                             loopThread.Join()
+                                                         End Sub
     End Sub
 
     Private Sub Reset()
@@ -103,31 +115,48 @@ Friend Module UI
         Program.Frm = Nothing
         Replies.Clear()
         Messages.Clear()
+        Seen.Clear()
     End Sub
 
+    ''' <summary>
+    ''' Answers the newest message box or dialog: it takes the next reply when first seen, and acts
+    ''' on it from the next tick on, again every half second while the window stays open.
+    ''' </summary>
     Private Sub AnswerOpenDialogs(ByVal sender As Object, ByVal e As EventArgs)
-        For Each box In Application.OpenForms.Cast(Of Form)().ToList()
-            Dim kind = box.GetType().Name
-            If (kind <> "MessageBoxForm" AndAlso kind <> "DialogForm") OrElse Not box.Visible OrElse Not Answered.Add(box) Then Continue For
-            Dim answer = If(Replies.Count > 0, Replies.Dequeue(), Nothing)
-            Select Case kind
-                Case "MessageBoxForm"
-                    Messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
-                    Dim buttons = Controls(box).OfType(Of Button)().ToList()
-                    Dim chosen = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer)
-                    If chosen Is Nothing Then chosen = buttons.First()
-                    chosen.PerformClick()
-                Case "DialogForm"
-                    Dim dialog = box.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)
-                    If TypeOf dialog Is FolderBrowserDialog Then
-                        CType(dialog, FolderBrowserDialog).SelectedPath = answer
-                        Controls(box).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
-                    Else
-                        Controls(box).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = answer
-                        Controls(box).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Save" OrElse b.Text.Replace("&", "") = "Open").PerformClick()
-                    End If
-            End Select
-        Next
+        Dim box = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso {"DialogForm", "MessageBoxForm"}.Contains(f.GetType().Name))
+        If box Is Nothing Then Return
+        If Not Seen.ContainsKey(box) Then
+            Seen(box) = Tuple.Create(If(Replies.Count > 0, Replies.Dequeue(), Nothing), 0)
+            If box.GetType().Name = "MessageBoxForm" Then Messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+            Return
+        End If
+        Dim answer = Seen(box).Item1
+        Dim ticks = Seen(box).Item2 + 1
+        Seen(box) = Tuple.Create(answer, ticks)
+        If ticks Mod 10 <> 1 Then Return
+        Dim buttons = Controls(box).OfType(Of Button)().ToList()
+        Dim dialog = box.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(box)
+        If dialog Is Nothing Then
+            Dim chosen = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer)
+            Click(If(chosen, buttons.First()))
+        ElseIf TypeOf dialog Is FolderBrowserDialog Then
+            CType(dialog, FolderBrowserDialog).SelectedPath = answer
+            Click(buttons.First(Function(b) b.Text.Replace("&", "") = "OK"))
+        Else
+            ' Goes to the file's folder first, as a user would: the dialog refuses a file while
+            ' its own folder is missing, such as the Desktop that it falls back to.
+            Dim view = GetType(FileDialog).GetField("mwfFileView", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+            view.GetType().GetMethod("ChangeDirectory", {GetType(Object), GetType(String)}).Invoke(view, {Nothing, Path.GetDirectoryName(answer)})
+            Controls(box).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Path.GetFileName(answer)
+            Click(buttons.First(Function(b) b.Text.Replace("&", "") = "Save" OrElse b.Text.Replace("&", "") = "Open"))
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Clicks once this tick is over, so that a message box that the click opens is answered too.
+    ''' </summary>
+    Private Sub Click(ByVal target As Button)
+        target.BeginInvoke(New Action(AddressOf target.PerformClick))
     End Sub
 
     Private Function Controls(ByVal parent As Control) As IEnumerable(Of Control)

@@ -76,6 +76,12 @@ Public Class UpdateTests
                        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is vHostGen.Frm)
                        Assert.False(File.Exists("vHostGenUpdate.exe"))
                        Assert.True(Program.Form1.Enabled)
+
+                       ' Yes, with no program on the server: the updater says so and starts nothing.
+                       UI.Reply("Yes")
+                       Program.Form1.CheckForUpdatesToolStripMenuItem.PerformClick()
+                       Assert.Equal("Critical Error: Could not contact the update server.", UI.Messages.Last())
+                       Assert.Equal("The update could not be downloaded.", Program.Frm.Status.Text)
                    Finally
                        server.Kill()
                    End Try
