@@ -137,18 +137,17 @@ Friend Module UI
         Dim buttons = Controls(box).OfType(Of Button)().ToList()
         Dim dialog = box.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(box)
         If dialog Is Nothing Then
-            Dim chosen = buttons.FirstOrDefault(Function(b) b.Text.Replace("&", "") = answer)
-            Click(If(chosen, buttons.First()))
+            Click(If(Named(buttons, answer), buttons.First()))
         ElseIf TypeOf dialog Is FolderBrowserDialog Then
             CType(dialog, FolderBrowserDialog).SelectedPath = answer
-            Click(buttons.First(Function(b) b.Text.Replace("&", "") = "OK"))
+            Click(Named(buttons, "OK"))
         Else
             ' Goes to the file's folder first, as a user would: the dialog refuses a file while
             ' its own folder is missing, such as the Desktop that it falls back to.
             Dim view = GetType(FileDialog).GetField("mwfFileView", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
             view.GetType().GetMethod("ChangeDirectory", {GetType(Object), GetType(String)}).Invoke(view, {Nothing, Path.GetDirectoryName(answer)})
             Controls(box).OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = Path.GetFileName(answer)
-            Click(buttons.First(Function(b) b.Text.Replace("&", "") = "Save" OrElse b.Text.Replace("&", "") = "Open"))
+            Click(Named(buttons, "Save", "Open"))
         End If
     End Sub
 
@@ -158,6 +157,11 @@ Friend Module UI
     Private Sub Click(ByVal target As Button)
         target.BeginInvoke(New Action(AddressOf target.PerformClick))
     End Sub
+
+    ''' <summary>The button captioned with one of the names, without its access key's "&amp;".</summary>
+    Private Function Named(ByVal buttons As IEnumerable(Of Button), ByVal ParamArray names As String()) As Button
+        Return buttons.FirstOrDefault(Function(b) names.Contains(b.Text.Replace("&", "")))
+    End Function
 
     Private Function Controls(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Controls(c)))

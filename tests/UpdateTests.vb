@@ -8,10 +8,14 @@ Imports System.Net.Sockets
 ''' </summary>
 Public Class UpdateTests
     Private Shared ReadOnly Stubs As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
-    Private Shared ReadOnly Port As Integer = PointProxyAtThisMachine()
+    Private Shared ReadOnly Port As Integer = PointAtTheStandIns()
     Private Shared ReadOnly Build As Integer = GetType(vHostGen.Form1).Assembly.GetName().Version.Build
 
-    Private Shared Function PointProxyAtThisMachine() As Integer
+    ''' <summary>
+    ''' Points http_proxy at a free port on this machine, where Serve starts the server stand-in,
+    ''' and puts stubs/ (taskkill) on PATH; returns the port.
+    ''' </summary>
+    Private Shared Function PointAtTheStandIns() As Integer
         Dim probe As New TcpListener(IPAddress.Loopback, 0)
         probe.Start()
         Dim free = CType(probe.LocalEndpoint, IPEndPoint).Port
