@@ -14,18 +14,25 @@ Module Driver
             Case "start"
                 ' Reports the main window once My.Application's message loop shows it, then closes it,
                 ' which ends the program only when it is the main form.
-                Dim look As New Windows.Forms.Timer With {.Interval = 100}
-                AddHandler look.Tick, Sub()
-                                          look.Stop()
-                                          With Program.Form1
-                                              Console.WriteLine("visible={0} enabled={1}", .Visible, .Enabled)
-                                              Console.WriteLine("DoNothing={0} AllOpts={1} AllowDeny={2}", .DoNothing.Checked, .AllOpts.Checked, .AllowDeny.Checked)
-                                              Console.WriteLine("RunCGI={0} SymLinks={1} DirBrowse={2}", .RunCGI.Enabled, .SymLinks.Enabled, .DirBrowse.Enabled)
-                                              .Close()
-                                          End With
-                                      End Sub
-                look.Start()
-                vHostGen.My.MyApplication.Main(New String() {})
+                Start(Sub()
+                          With Program.Form1
+                              Console.WriteLine("visible={0} enabled={1}", .Visible, .Enabled)
+                              Console.WriteLine("DoNothing={0} AllOpts={1} AllowDeny={2}", .DoNothing.Checked, .AllOpts.Checked, .AllowDeny.Checked)
+                              Console.WriteLine("RunCGI={0} SymLinks={1} DirBrowse={2}", .RunCGI.Enabled, .SymLinks.Enabled, .DirBrowse.Enabled)
+                              .Close()
+                          End With
+                      End Sub)
+                Return 0
+            Case "firstrun"
+                ' Reports whether Mono lets the main window and its fields take input while the
+                ' first-run Settings is open, and again once OK has stored an existing httpd.conf.
+                Start(Sub()
+                          Console.Write("while Settings is open: {0}", TakesInput(Program.Form1.svrname))
+                          Program.Settings.HttpdConf.Text = Path.GetFullPath("httpd.conf")
+                          Program.Settings.OK_Button.PerformClick()
+                          Console.WriteLine(", after OK: {0}", TakesInput(Program.Form1.svrname))
+                          Program.Form1.Close()
+                      End Sub)
                 Return 0
             Case "exit"
                 UI.Run(Sub()
@@ -40,6 +47,26 @@ Module Driver
         End Select
         Console.Write("still running")
         Return 1
+    End Function
+
+    ''' <summary>Starts the program through My.Application and runs look once its message loop runs.</summary>
+    Private Sub Start(ByVal look As Action)
+        Dim once As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler once.Tick, Sub()
+                                  once.Stop()
+                                  look()
+                              End Sub
+        once.Start()
+        vHostGen.My.MyApplication.Main(New String() {})
+    End Sub
+
+    ''' <summary>
+    ''' Whether Mono lets the control and its form take input: what XplatUI holds for their windows,
+    ''' which a click needs, not the Enabled properties.
+    ''' </summary>
+    Private Function TakesInput(ByVal field As Control) As Boolean
+        Dim isEnabled = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("IsEnabled", BindingFlags.NonPublic Or BindingFlags.Static)
+        Return CBool(isEnabled.Invoke(Nothing, {field.FindForm().Handle})) AndAlso CBool(isEnabled.Invoke(Nothing, {field.Handle}))
     End Function
 
     ''' <summary>Runs a step in a new process in the given folder and returns what it printed.</summary>

@@ -51,6 +51,15 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub FirstRunOkLetsTheMainWindowTakeInputThroughTheRealStart()
+        Dim exitCode As Integer
+        Dim output = Driver.Drive("firstrun", UI.NewFolder(False), exitCode)
+
+        Assert.Equal(0, exitCode)
+        Assert.Contains("while Settings is open: False, after OK: True", output)
+    End Sub
+
+    <Fact>
     Public Sub FirstRunCancelAnsweredYesEndsTheProgram()
         Dim exitCode As Integer
         Dim output = Driver.Drive("quit", UI.NewFolder(False), exitCode)

@@ -19,6 +19,9 @@ Namespace My
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.vHostGen.Form1
+            ' Mono gives a window the Enabled state its form has when the window is made; made here,
+            ' before Load, the first-run Settings locks only the main window's controls, which OK unlocks.
+            Dim handle As IntPtr = Me.MainForm.Handle
         End Sub
     End Class
 End Namespace
