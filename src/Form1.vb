@@ -667,12 +667,19 @@ Public Class Form1
         Else
             stream = New StreamReader("temp.txt")
             ' The file must hold only a whole number. ReadToEnd's text is converted to Integer
-            ' implicitly, and non-numeric content throws.
-            vername = stream.ReadToEnd()
+            ' implicitly; other content is reported and nothing is compared.
+            Try
+                vername = stream.ReadToEnd()
+            Catch ex As InvalidCastException
+                MsgBox("Critical Error: The update server did not send a build number.", MsgBoxStyle.Critical, "Error")
+                UpdError = 1
+            End Try
             stream.Close()
 
-            ' If the version on the server = the current version...
-            If vername = My.Application.Info.Version.Build Then
+            If UpdError = 1 Then
+                ' Don't do anything
+            ElseIf vername = My.Application.Info.Version.Build Then
+                ' If the version on the server = the current version...
                 lbl.Text = "vHostGen for Windows"
                 MsgBox("vHostGen is up to date!", MsgBoxStyle.Information)
             ElseIf vername < My.Application.Info.Version.Build Then

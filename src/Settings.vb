@@ -7,7 +7,7 @@ Public Class Settings
     Private Const MF_DISABLED As Integer = 2
 
     Private Declare Function RemoveMenu Lib "user32" _
-    (ByVal hMenu As IntPtr, ByVal nPosition As Integer, ByVal wFlags As Long) As IntPtr
+    (ByVal hMenu As IntPtr, ByVal nPosition As Integer, ByVal wFlags As Integer) As IntPtr
     Private Declare Function GetSystemMenu Lib "user32" _
     (ByVal hWnd As IntPtr, ByVal bRevert As Boolean) As IntPtr
     Private Declare Function GetMenuItemCount Lib "user32" _

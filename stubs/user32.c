@@ -30,7 +30,7 @@ int GetMenuItemCount(void *hMenu)
     return (i >= 0 && i < MENUS && owner[i]) ? count[i] : -1;
 }
 
-intptr_t RemoveMenu(void *hMenu, int nPosition, int64_t wFlags)
+intptr_t RemoveMenu(void *hMenu, int nPosition, unsigned int wFlags)
 {
     intptr_t i = (intptr_t)hMenu - 1;
     (void)wFlags;

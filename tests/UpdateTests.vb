@@ -42,7 +42,7 @@ Public Class UpdateTests
     End Function
 
     ''' <summary>Puts the build number and, when given, the program on the server.</summary>
-    Private Shared Function Publish(ByVal folder As String, ByVal serverBuild As Integer, Optional ByVal program As Byte() = Nothing) As String
+    Private Shared Function Publish(ByVal folder As String, ByVal serverBuild As String, Optional ByVal program As Byte() = Nothing) As String
         Dim published = Path.Combine(folder, "server", "vhg")
         Directory.CreateDirectory(published)
         File.WriteAllText(Path.Combine(published, "vhostgen.txt"), serverBuild.ToString())
@@ -71,12 +71,19 @@ Public Class UpdateTests
                        Program.Form1.CheckForUpdatesToolStripMenuItem.PerformClick()
                        Assert.Contains("but the server reported an older release!", UI.Messages.Last())
 
+                       ' Anything but a build number is reported, the download removed and the window unlocked.
+                       Publish(folder, "not a number")
+                       Program.Form1.CheckForUpdatesToolStripMenuItem.PerformClick()
+                       Assert.Equal("Critical Error: The update server did not send a build number.", UI.Messages.Last())
+                       Assert.False(File.Exists("temp.txt"))
+                       Assert.True(Program.Form1.Enabled)
+
                        ' A newer build offers the update; No leaves everything as it was.
                        Publish(folder, Build + 1)
                        UI.Reply("No")
                        Program.Form1.CheckForUpdatesToolStripMenuItem.PerformClick()
                        Assert.StartsWith("There is a new version of vHostGen available.", UI.Messages.Last())
-                       Assert.Equal(3, UI.Messages.Count)
+                       Assert.Equal(4, UI.Messages.Count)
                        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(f) TypeOf f Is vHostGen.Frm)
                        Assert.False(File.Exists("vHostGenUpdate.exe"))
                        Assert.True(Program.Form1.Enabled)
