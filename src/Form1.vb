@@ -637,7 +637,7 @@ Public Class Form1
         Dim stream As StreamReader
         Dim vername As Integer
         Dim UpdError As Integer
-        Dim myRetVal As String
+        Dim myRetVal As MsgBoxResult
 
         ' The form is disabled while the download blocks the UI thread and is enabled again at the
         ' end.
@@ -688,8 +688,7 @@ Public Class Form1
                 lbl.Text = "Update found"
                 ' Otherwise...
                 myRetVal = MsgBox("There is a new version of vHostGen available." & vbCrLf & "Do you want to update?", vbQuestion + vbYesNo)
-                ' MsgBox gives 6 on yes
-                If myRetVal = 6 Then
+                If myRetVal = MsgBoxResult.Yes Then
                     lbl.Text = "Updating vHostGen..."
                     Frm.Show()
                 End If

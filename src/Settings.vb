@@ -69,8 +69,8 @@ Public Class Settings
             Form1.Enabled = True
             Me.Close()
         Else
-            Dim temp As String = MsgBox("You have not set vHostGen up." & vbNewLine & "Are you sure you want to quit?", _
-                                        MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exit now?")
+            Dim temp As MsgBoxResult = MsgBox("You have not set vHostGen up." & vbNewLine & "Are you sure you want to quit?", _
+                                              MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exit now?")
             If temp = MsgBoxResult.Yes Then
                 End
             End If
