@@ -396,8 +396,7 @@ Public Class Form1
                 End
 
             Case System.PlatformID.Win32NT
-                Dim vNum As Integer = VersionInfo.Version.Major
-                Select Case vNum
+                Select Case VersionInfo.Version.Major
 
                     Case 5
                         MsgBox("vHostGen requires Microsoft Windows Vista/Server 2008 or later." & vbCrLf & "Please upgrade your operating system.", MsgBoxStyle.Critical, "Error")
@@ -409,11 +408,7 @@ Public Class Form1
     End Sub
 
     Public Sub UpgradeMode()
-        Dim Shell As String
-
-        Shell = "taskkill /im vhostgen.exe"
-
-        Microsoft.VisualBasic.Shell(Shell, AppWinStyle.MinimizedFocus)
+        Shell("taskkill /im vhostgen.exe", AppWinStyle.MinimizedFocus)
 
         ' Shell returns without waiting for taskkill, so this pause gives it time to finish before
         ' Frm is shown.
@@ -445,7 +440,7 @@ Public Class Form1
             End Select
         Next
 
-        lbl.Text = String.Format("vHostGen for Windows")
+        lbl.Text = "vHostGen for Windows"
 
         If File.Exists("fr.cfg") Then
             HttpConfLoc = New StreamReader("fr.cfg")

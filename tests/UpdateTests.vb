@@ -45,7 +45,7 @@ Public Class UpdateTests
     Private Shared Function Publish(ByVal folder As String, ByVal serverBuild As String, Optional ByVal program As Byte() = Nothing) As String
         Dim published = Path.Combine(folder, "server", "vhg")
         Directory.CreateDirectory(published)
-        File.WriteAllText(Path.Combine(published, "vhostgen.txt"), serverBuild.ToString())
+        File.WriteAllText(Path.Combine(published, "vhostgen.txt"), serverBuild)
         If program IsNot Nothing Then File.WriteAllBytes(Path.Combine(published, "vhostgen.exe"), program)
         Return Path.Combine(folder, "server")
     End Function
