@@ -19,12 +19,12 @@ Public Class Form1
     Private Options_SymLinks As String
     Private Options As String
     Private ipaddr_vhost As String
-    Private NoError As Integer
-    Private EnabledOptions1 As Integer
-    Private EnabledOptions2 As Integer
-    Private EnabledOptions3 As Integer
-    Private EnabledOptions4 As Integer
-    Private EnabledOptionsAdd As Integer
+    Private HasError As Integer
+    Private UncheckedOptions1 As Integer
+    Private UncheckedOptions2 As Integer
+    Private UncheckedOptions3 As Integer
+    Private UncheckedOptions4 As Integer
+    Private UncheckedOptionsAdd As Integer
     Private AllowIP As String
     Private AllowIPEntered1 As Integer
     Private AllowIPEntered2 As Integer
@@ -469,59 +469,59 @@ Public Class Form1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Check for errors
         HasGen = 0
-        EnabledOptions1 = 0
-        EnabledOptions2 = 0
-        EnabledOptions3 = 0
-        EnabledOptions4 = 0
-        EnabledOptionsAdd = 0
+        UncheckedOptions1 = 0
+        UncheckedOptions2 = 0
+        UncheckedOptions3 = 0
+        UncheckedOptions4 = 0
+        UncheckedOptionsAdd = 0
         genedhost.Text = ""
 
         ' Cleared first so messages from an earlier click don't remain in the list.
         Binderror.ErrorDesc.Items.Clear()
-        NoError = 0
+        HasError = 0
         If svrname.Text = "" Then
             Binderror.ErrorDesc.Items.Add("No server name was specified")
-            NoError = 1
+            HasError = 1
         End If
 
         If droot.Text = "" Then
             Binderror.ErrorDesc.Items.Add("No document root was specified")
-            NoError = 1
+            HasError = 1
         End If
 
         If AllOpts.Checked = False Then
-            EnabledOptions1 = 1
+            UncheckedOptions1 = 1
         End If
 
         If RunCGI.Checked = False Then
-            EnabledOptions2 = 1
+            UncheckedOptions2 = 1
         End If
 
         If DirBrowse.Checked = False Then
-            EnabledOptions3 = 1
+            UncheckedOptions3 = 1
         End If
 
         If SymLinks.Checked = False Then
-            EnabledOptions4 = 1
+            UncheckedOptions4 = 1
         End If
 
-        EnabledOptionsAdd = EnabledOptions1 + EnabledOptions2 + EnabledOptions3 + EnabledOptions4
+        UncheckedOptionsAdd = UncheckedOptions1 + UncheckedOptions2 + UncheckedOptions3 + UncheckedOptions4
 
         ' Each unticked box adds 1, so 4 means no option at all is ticked.
-        If EnabledOptionsAdd = 4 Then
+        If UncheckedOptionsAdd = 4 Then
             Binderror.ErrorDesc.Items.Add("No options were selected")
-            NoError = 1
+            HasError = 1
         End If
 
         ' Only this exact text is rejected; other address text passes as typed.
         If ipaddr.Text = "0.0.0.0" Then
             Binderror.ErrorDesc.Items.Add("The specified IP address points to the developer's hometown, /dev/null.")
-            NoError = 1
+            HasError = 1
         End If
 
         ' All checks run before this, so every problem is listed at once; Genvhost runs only when
         ' none was found.
-        If NoError = 1 Then
+        If HasError = 1 Then
             Binderror.Show()
         Else
             Genvhost()
