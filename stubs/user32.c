@@ -13,14 +13,13 @@ static int count[MENUS];
 void *GetSystemMenu(void *hWnd, int bRevert)
 {
     int i;
-    for (i = 0; i < MENUS && owner[i]; i++)
-        if (owner[i] == hWnd) {
-            if (bRevert) count[i] = ITEMS;
-            return bRevert ? 0 : (void *)(intptr_t)(i + 1);
-        }
+    for (i = 0; i < MENUS && owner[i] && owner[i] != hWnd; i++)
+        ;
     if (i == MENUS) return 0;
-    owner[i] = hWnd;
-    count[i] = ITEMS;
+    if (!owner[i] || bRevert) {
+        owner[i] = hWnd;
+        count[i] = ITEMS;
+    }
     return bRevert ? 0 : (void *)(intptr_t)(i + 1);
 }
 
